@@ -1,0 +1,288 @@
+Imports KBHook
+Imports RegistryUtils
+
+Partial Public Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Private dui As FormState
+    Private duk() As String
+
+    Private dus As Integer
+    Private WithEvents KHOOK As KeyboardLowLevelHook
+    Private WithEvents RegMonitor_QuickTranslate As RegistryMonitor
+
+    Private dvy As PrintPreviewDialog
+
+    Public Sub sup_PrnPreviewDialog(ByVal as_PrnPreviewDialog As PrintPreviewDialog)
+        dvy = as_PrnPreviewDialog
+    End Sub
+
+    Public Function fup_BottomFormPages() As Integer
+
+        Return dus
+    End Function
+
+    Public Sub sup_BottomFormPages(ByVal as_BottomFormPages As Integer)
+        dus = as_BottomFormPages
+    End Sub
+
+    Private dwb As Elegant.Ui.ColorDialog
+
+    Public Function fup_ColorDialog() As Elegant.Ui.ColorDialog
+        Return dwb
+    End Function
+
+    Public Sub sup_ColorDialog(ByVal as_ColorDialog As Elegant.Ui.ColorDialog)
+        dwb = as_ColorDialog
+    End Sub
+
+    Private dwc As Font
+
+    Public Function fup_CommandFont() As Font
+        Return dwc
+    End Function
+
+    Public Sub sup_CommandFont(ByVal as_CommandFont As Font)
+        dwc = as_CommandFont
+    End Sub
+
+    Private dwd As Color
+
+    Public Function fup_CommandColor() As Color
+        Return dwd
+    End Function
+
+    Public Sub sup_CommandColor(ByVal as_CommandColor As Color)
+        dwd = as_CommandColor
+    End Sub
+
+    Public Function fup_SearchUtility() As PopupHandler
+        ' The owner is set only when none is assigned, so an owner set earlier is kept.
+        If Me.SearchUtility.OwnerForm Is Nothing Then
+            Me.SearchUtility.OwnerForm = Me
+        End If
+
+        Return Me.SearchUtility
+
+    End Function
+
+    Public Sub sup_SearchUtility(ByVal as_SearchUtility As PopupHandler)
+        Me.SearchUtility = as_SearchUtility
+    End Sub
+
+
+    Public Function fup_BtnTextEdit() As FormState
+        Return Me.dui
+    End Function
+
+    ''' <summary>
+    ''' Writes 1 to 6 in the same order that sp_SearchButtonSelection reads back, so the two tables
+    ''' must stay in step. A FormState not listed stores 0. Only the stored setting changes here;
+    ''' dui is set from it in sp_SearchButtonSelection.
+    ''' </summary>
+    Public Sub sup_BtnTextEdit(ByVal _el As FormState)
+        Dim ButtonIndex As Integer = 0
+
+        Select Case _el
+            Case FormState.TITLE
+                ButtonIndex = 1
+
+            Case FormState.ACCURACY
+                ButtonIndex = 2
+
+            Case FormState.DOMAIN
+                ButtonIndex = 3
+
+            Case FormState.WORDS
+                ButtonIndex = 4
+
+            Case FormState.AUTHOR
+                ButtonIndex = 5
+
+            Case FormState.TOPIC
+                ButtonIndex = 6
+
+        End Select
+
+        SetSearchButtonIndex(My.Settings, ButtonIndex)
+        SaveSettings(My.Settings)
+    End Sub
+
+    ''' <summary>
+    ''' Same numbering as sup_BtnTextEdit. Returns 0 when dui matches none of the listed states.
+    ''' </summary>
+    Public Function fp_SearchButtonSelection() As Integer
+        Dim R As Integer = 0
+
+        Select Case Me.dui
+
+            Case FormState.TITLE
+                R = 1
+            Case FormState.ACCURACY
+                R = 2
+            Case FormState.DOMAIN
+                R = 3
+            Case FormState.WORDS
+                R = 4
+            Case FormState.AUTHOR
+                R = 5
+            Case FormState.TOPIC
+                R = 6
+
+        End Select
+
+
+        Return R
+    End Function
+
+    ''' <summary>
+    ''' A positive Index overrides the stored setting. Any value above 6 or below 0 is reset to 1
+    ''' and saved. A value of 0 passes that check but matches no case, so dui keeps its current
+    ''' value.
+    ''' </summary>
+    Private Sub sp_SearchButtonSelection(Optional ByVal Index As Integer = -1)
+        Dim ButtonIndex As Integer = GetSearchButtonIndex(My.Settings)
+
+        If Index > 0 Then
+            ButtonIndex = Index
+        End If
+
+        If ButtonIndex < 0 Or ButtonIndex > 6 Then
+            ButtonIndex = 1
+            SetSearchButtonIndex(My.Settings, ButtonIndex)
+            My.Settings.Save()
+        End If
+
+        Select Case ButtonIndex
+
+            Case 1
+                Me.dui = FormState.TITLE
+            Case 2
+                Me.dui = FormState.ACCURACY
+            Case 3
+                Me.dui = FormState.DOMAIN
+            Case 4
+                Me.dui = FormState.WORDS
+            Case 5
+                Me.dui = FormState.AUTHOR
+            Case 6
+                Me.dui = FormState.TOPIC
+        End Select
+
+
+    End Sub
+
+    Public Function fp_Reg_AsnadTarikhiCheckState() As Boolean
+        Dim reg As Integer
+
+        Try
+
+            ' Any nonzero value counts as checked. A failed read returns False rather than
+            ' raising.
+            reg = GetCheckStateValue(GetRegistrySettings())
+
+            If reg = 0 Then
+                Return False
+            Else
+                Return True
+            End If
+        Catch ex As Exception
+            Return False
+        End Try
+
+    End Function
+
+    ''' <summary>
+    ''' The keyboard button's check state is forced to match the saved setting on each call. The
+    ''' return value is that same setting.
+    ''' </summary>
+    Public Function sp_Can_Search_with_Keyboard() As Boolean
+        Dim R As Boolean
+        Dim KeyboardOn As Boolean = My.Settings.Keyboard
+
+        If Not KeyboardOn Then
+            SetChecked(GetKeyboardButton(Me), False)
+            R = False
+        Else
+            SetChecked(GetKeyboardButton(Me), True)
+            R = True
+        End If
+
+        Return R
+    End Function
+
+    ''' <summary>
+    ''' If duk is Nothing, reading its Length throws, the exception is caught, and the result is
+    ''' False. Nothing entries are skipped.
+    ''' </summary>
+    Public Function fpBookmark_Find_Shahname(ByVal as_Sender_Text As String) As Boolean
+        Dim IsFind As Boolean
+        Dim ARR() As String
+        Dim li_item As String = Nothing
+        Dim I As Integer
+        Try
+            ARR = Me.duk
+            For I = 0 To ARR.Length - 1
+                li_item = ARR(I)
+
+                If li_item IsNot Nothing Then
+                    IsFind = as_Sender_Text = li_item
+
+                    If IsFind Then
+                        Return True
+                    End If
+                End If
+            Next I
+
+        Catch ex As Exception
+        End Try
+
+        Return False
+
+    End Function
+
+    Public Sub sp_HideProgress()
+        SetVisible(GetProgressPanel(Me), False)
+        SetVisible(Palayesh_Lblprogress, False)
+        SetVisible(GetProgressBar(Me), False)
+    End Sub
+
+    Public Function fp_Is_MainTab_Visible() As Boolean
+        If GetCurrentTabPage(GetMainRibbon(Me)) Is GetMainTabPage(Me) Then
+            Return True
+        End If
+        Return False
+    End Function
+
+    Public Function fp_Is_Knowledge_Visible() As Boolean
+        ' Or does not short-circuit, so all three tab lookups always run. Any one match counts as
+        ' visible.
+        If GetCurrentTabPage(GetMainRibbon(Me)) Is GetSearchTabPage(Me) Or GetCurrentTabPage(ParsRibbon) Is GetKnowledgeTabPage(Me) Or ParsRibbon.CurrentTabPage Is Ribbon_Knowledge Then
+            Return True
+        End If
+        Return False
+    End Function
+
+    Public Function fp_Is_Bookmarktab_Visible() As Boolean
+        Return GetMainRibbon(Me).CurrentTabPage Is GetBookmarkTabPage(Me)
+    End Function
+
+    Public Function fp_Is_Ariz_Visible() As Boolean
+        Return IIf(GetMainRibbon(Me).CurrentTabPage Is GetArizTabPage(Me), True, False)
+    End Function
+
+    Public Sub sp_SetBottomPages_Control_Visible(ByVal IsVisible As Boolean)
+
+        ' The bookmark tab is shown when IsVisible is False, and only while the bottom pages are
+        ' visible. The reparenting and the Dock reset below run either way.
+        If IsBottomPagesVisible(Me) Then
+            SetVisible(GetBookmarkTabPage(Me), Not IsVisible)
+        End If
+
+        GetBottomPagesControl(Me).Parent = GetBottomPagesHost(Me)
+
+        GetBookmarkTabPage(Me).Dock = DockStyle.None
+
+    End Sub
+
+End Class
