@@ -32,6 +32,20 @@ namespace Elegant.Ui.Properties {
             }
         }
         
+        internal static global::System.Drawing.Bitmap GroupExpandButton_Collapsed {
+            get {
+                object obj = ResourceManager.GetObject("GroupExpandButton_Collapsed", resourceCulture);
+                return ((global::System.Drawing.Bitmap)(obj));
+            }
+        }
+        
+        internal static global::System.Drawing.Bitmap GroupExpandButton_Expanded {
+            get {
+                object obj = ResourceManager.GetObject("GroupExpandButton_Expanded", resourceCulture);
+                return ((global::System.Drawing.Bitmap)(obj));
+            }
+        }
+        
         internal static System.Drawing.Bitmap NavBarCloseButton {
             get {
                 object obj = ResourceManager.GetObject("NavBarCloseButton", resourceCulture);
