@@ -13,33 +13,33 @@ Partial Public Class EditorForm
      (ByVal virtualKey As Integer) As Short
 
     Private _components As System.ComponentModel.IContainer
-    Friend WithEvents _emoticon4Button As System.Windows.Forms.Button
-    Friend WithEvents _emoticon9Button As System.Windows.Forms.Button
-    Friend WithEvents _emoticon8Button As System.Windows.Forms.Button
-    Friend WithEvents _emoticon7Button As System.Windows.Forms.Button
-    Friend WithEvents _emoticon6Button As System.Windows.Forms.Button
-    Friend WithEvents _emoticon5Button As System.Windows.Forms.Button
-    Friend WithEvents _emoticonsButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _emoticon10Button As System.Windows.Forms.Button
-    Friend WithEvents _emoticon11Button As System.Windows.Forms.Button
-    Friend WithEvents _emoticon12Button As System.Windows.Forms.Button
-    Friend WithEvents _frameSkinner As Elegant.Ui.FormFrameSkinner
-    Friend WithEvents _mainPanel As System.Windows.Forms.Panel
-    Friend WithEvents _copyParsiDropDown As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents _copyParsiMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _copyHtmlParsiMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _settingsButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _separator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _separator4 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _editorPanel As Elegant.Ui.Panel
-    Friend WithEvents _deleteButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _separator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _undoButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _thirdToolStrip As System.Windows.Forms.ToolStrip
-    Friend WithEvents _helpButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _separator5 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _hintButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _sendToWindowDropDown As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents emoticon4 As System.Windows.Forms.Button
+    Friend WithEvents emoticon9 As System.Windows.Forms.Button
+    Friend WithEvents emoticon8 As System.Windows.Forms.Button
+    Friend WithEvents emoticon7 As System.Windows.Forms.Button
+    Friend WithEvents emoticon6 As System.Windows.Forms.Button
+    Friend WithEvents emoticon5 As System.Windows.Forms.Button
+    Friend WithEvents btnemoticon As System.Windows.Forms.ToolStripButton
+    Friend WithEvents emoticon10 As System.Windows.Forms.Button
+    Friend WithEvents emoticon11 As System.Windows.Forms.Button
+    Friend WithEvents emoticon12 As System.Windows.Forms.Button
+    Friend WithEvents FormFrameSkinner1 As Elegant.Ui.FormFrameSkinner
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents drpcopyparsi As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents btncopyparsi As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnsettings As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Panel2 As Elegant.Ui.Panel
+    Friend WithEvents btnclearpinglish As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnundo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip3 As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnon As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents pnlhint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnpastelinglish As System.Windows.Forms.ToolStripDropDownButton
 
     ''' <summary>
     ''' These helpers are also created by field initializers, so they exist before
@@ -94,6 +94,13 @@ Partial Public Class EditorForm
         InitializeComponent()
 
     End Sub
+
+    ''' <summary>
+    ''' The editor's value: the Persian text it holds.
+    ''' </summary>
+    Public Function GetValue() As String
+        Return txtparsi.Text
+    End Function
 
 
     ''' <summary>

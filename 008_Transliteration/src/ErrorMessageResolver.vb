@@ -3,7 +3,6 @@ Imports App.Crypto
 Partial Public Class ErrorMessageResolver
     Public Sub New()
         Initialize()
-        Initialize(Me)
     End Sub
 
     Public Function GetMessage(code As ErrorCode) As String

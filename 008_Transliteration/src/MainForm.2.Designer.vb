@@ -5,7 +5,7 @@ Partial Class MainForm
     Friend WithEvents Button47 As Elegant.Ui.Button
     Friend WithEvents lblzoom As Elegant.Ui.Label
     Friend WithEvents PrintPreviewZoomSlider As Elegant.Ui.Slider
-    Friend WithEvents Panel5 As Elegant.Ui.Panel
+    Friend WithEvents PreviewPanel As Elegant.Ui.Panel
     Friend WithEvents txtcurrentpage As Elegant.Ui.TextBox
     Private WithEvents btnnextpage As Elegant.Ui.Button
     Private WithEvents btnpreviouspage As Elegant.Ui.Button

@@ -120,4 +120,137 @@ Partial Public Class MainForm
         ResetRibbon(GetRibbon(Me))
         AssignProperty(GetInnerControl(GetContentControl(Me)), RightToLeft.Yes)
     End Sub
+
+    Private Shared Function ReadProviderFlag(ByVal provider As SettingsProvider) As Boolean
+        Return provider.Locked
+    End Function
+
+    Private Shared Function ReadPromptSetting(ByVal settings As My.MySettings) As Boolean
+        Return settings.ShowPrompt
+    End Function
+
+    Private Shared Function IsBinderBusy(ByVal binder As DataSourceBinder) As Boolean
+        Return binder.IsBusy
+    End Function
+
+    Private Shared Function GetSettings() As My.MySettings
+        Return My.Settings
+    End Function
+
+    Private Shared Function GetForms() As Object
+        Return My.Forms
+    End Function
+
+    Private Shared Sub AssignProperty(ByVal target As Form, ByVal opacity As Double)
+        target.Opacity = opacity
+    End Sub
+
+    Private Shared Sub AssignProperty(ByVal target As Control, ByVal direction As RightToLeft)
+        target.RightToLeft = direction
+    End Sub
+
+    Private Shared Function ShowFormDialog(ByVal dialog As Form) As DialogResult
+        Return dialog.ShowDialog()
+    End Function
+
+    Private Shared Function ResolveAuditForm(ByVal forms As Object) As AuditWindow
+        Return CType(forms, App.Hosting.AppServices.FormCollection).GetAuditForm()
+    End Function
+
+    Private Shared Function GetRememberOption(ByVal dialog As AuditWindow) As CheckBox
+        Return dialog.chkremember
+    End Function
+
+    Private Shared Function IsOptionChecked(ByVal box As CheckBox) As Boolean
+        Return box.Checked
+    End Function
+
+    Private Shared Sub StoreSelectedCode(ByVal settings As My.MySettings, ByVal code As Integer)
+        settings.SelectedCode = code
+    End Sub
+
+    Private Shared Sub SetSettingsFlag(ByVal settings As My.MySettings, ByVal value As Boolean)
+        settings.ShowPrompt = value
+    End Sub
+
+    Private Shared Function GetMainPanel(ByVal form As MainForm) As Elegant.Ui.Panel
+        Return form.Main_Container
+    End Function
+
+    Private Shared Function GetControlCollection(ByVal panel As Control) As Control.ControlCollection
+        Return panel.Controls
+    End Function
+
+    Private Shared Sub AddToCollection(ByVal collection As Control.ControlCollection, ByVal item As Control)
+        collection.Add(item)
+    End Sub
+
+    Private Shared Function GetHeaderControl(ByVal form As MainForm) As Control
+        Return form.shadowpanel
+    End Function
+
+    Private Shared Function GetContentControl(ByVal form As MainForm) As Control
+        Return form.Second_Container
+    End Function
+
+    Private Shared Function GetHostControl(ByVal form As MainForm) As Control
+        Return form.DocumentControl
+    End Function
+
+    Private Shared Function GetFooterControl(ByVal form As MainForm) As Control
+        Return form.Panelkeyboadparent
+    End Function
+
+    Private Shared Sub RefreshControl(ByVal statusBar As StatusBarControl)
+        statusBar.Refresh()
+    End Sub
+
+    Private Shared Function ReadState(ByVal form As MainForm) As FormState
+        Return form._formState
+    End Function
+
+    Private Shared Sub SetHostReady(ByVal host As Control, ByVal ready As Boolean)
+        host.Enabled = ready
+    End Sub
+
+    Private Shared Sub SetCaption(ByVal tab As Elegant.Ui.RibbonTabPage, ByVal caption As String)
+        tab.Text = caption
+    End Sub
+
+    Private Shared Function GetMainTab(ByVal form As MainForm) As Elegant.Ui.RibbonTabPage
+        Return form.Ribbon_Home
+    End Function
+
+    Private Shared Sub SetItemVisible(ByVal item As Control, ByVal visible As Boolean)
+        item.Visible = visible
+    End Sub
+
+    Private Shared Function GetFirstToolItem(ByVal form As MainForm) As Control
+        Return form.btnfasttranslate
+    End Function
+
+    Private Shared Function GetSecondToolItem(ByVal form As MainForm) As Control
+        Return form.btntextanalyse
+    End Function
+
+    Private Shared Sub ResetRibbon(ByVal ribbon As Elegant.Ui.Ribbon)
+        ribbon.ResetRightToLeft()
+    End Sub
+
+    Private Shared Function GetRibbon(ByVal form As MainForm) As Elegant.Ui.Ribbon
+        Return form.ParsRibbon
+    End Function
+
+    Private Shared Function GetInnerControl(ByVal container As Control) As Control
+        Return container.Controls(0)
+    End Function
+
+    Private Sub SetResultCode(ByVal code As Integer)
+        _activeIndex = code
+    End Sub
+
+    Private Function CurrentState() As FormState
+        Return _formState
+    End Function
+
 End Class

@@ -53,15 +53,15 @@ Partial Public Class MainForm
     Private _sourceText As String = ""
     Private _targetText As String = ""
     Private _viewMode As ViewMode = ViewMode.Normal
-    Private _printSettings As New PrintSettings()
+    Private PrinterConfig As New PrintSettings()
     Private _printTitle As String = ""
     Private _printHeader As Boolean = False
     Private _printFooter As Boolean = True
     Private _printMargin As Integer = 5
     Private _printDocument As New System.Drawing.Printing.PrintDocument()
     Private _pageCounter As Integer = 0
-    Private _printPreviewDialog As New System.Windows.Forms.PrintPreviewDialog()
-    Private _printLineIndex As Integer = 0
+    Private PrintPreviewDialog1 As New System.Windows.Forms.PrintPreviewDialog()
+    Private CurrentLine As Integer = 0
     Private _autoTranslate As Boolean = True
     Private _colorDialog As New Elegant.Ui.ColorDialog()
     Private _textFont As New Font("", 12.0!, FontStyle.Regular, GraphicsUnit.Point)

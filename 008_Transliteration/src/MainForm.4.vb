@@ -285,4 +285,85 @@ Partial Public Class MainForm
 
     End Sub
 
+
+    Private Shared Sub SetSearchButtonIndex(ByVal settings As My.MySettings, ByVal index As Integer)
+        settings.SearchButtonIndex = index
+    End Sub
+
+    Private Shared Function GetSearchButtonIndex(ByVal settings As My.MySettings) As Integer
+        Return settings.SearchButtonIndex
+    End Function
+
+    Private Shared Sub SaveSettings(ByVal settings As My.MySettings)
+        settings.Save()
+    End Sub
+
+    Private Shared Function GetRegistrySettings() As Microsoft.Win32.RegistryKey
+        Return Application.UserAppDataRegistry
+    End Function
+
+    Private Shared Function GetCheckStateValue(ByVal key As Microsoft.Win32.RegistryKey) As Integer
+        Return CInt(key.GetValue("AsnadTarikhi", 0))
+    End Function
+
+    Private Shared Sub SetChecked(ByVal button As Elegant.Ui.ToggleButton, ByVal value As Boolean)
+        button.Checked = value
+    End Sub
+
+    Private Shared Function GetKeyboardButton(ByVal form As MainForm) As Elegant.Ui.ToggleButton
+        Return form.btnkeyboard
+    End Function
+
+    Private Shared Sub SetVisible(ByVal item As Control, ByVal visible As Boolean)
+        item.Visible = visible
+    End Sub
+
+    Private Shared Function GetProgressPanel(ByVal form As MainForm) As Control
+        Return form.StatusBarPane2
+    End Function
+
+    Private Shared Function GetProgressBar(ByVal form As MainForm) As Control
+        Return form.Palayesh_Progress
+    End Function
+
+    Private Shared Function GetCurrentTabPage(ByVal ribbon As Elegant.Ui.Ribbon) As Elegant.Ui.RibbonTabPage
+        Return ribbon.CurrentTabPage
+    End Function
+
+    Private Shared Function GetMainRibbon(ByVal form As MainForm) As Elegant.Ui.Ribbon
+        Return form.ParsRibbon
+    End Function
+
+    Private Shared Function GetMainTabPage(ByVal form As MainForm) As Elegant.Ui.RibbonTabPage
+        Return form.Ribbon_Home
+    End Function
+
+    Private Shared Function GetSearchTabPage(ByVal form As MainForm) As Elegant.Ui.RibbonTabPage
+        Return form.Ribbon_Dictionaries
+    End Function
+
+    Private Shared Function GetKnowledgeTabPage(ByVal form As MainForm) As Elegant.Ui.RibbonTabPage
+        Return form.Ribbon_Knowledge
+    End Function
+
+    Private Shared Function GetBookmarkTabPage(ByVal form As MainForm) As Elegant.Ui.RibbonTabPage
+        Return form.Ribbon_Shahnameh
+    End Function
+
+    Private Shared Function GetArizTabPage(ByVal form As MainForm) As Elegant.Ui.RibbonTabPage
+        Return form.Ribbon_Names
+    End Function
+
+    Private Shared Function IsBottomPagesVisible(ByVal form As MainForm) As Boolean
+        Return form.SplitContainer2.Visible
+    End Function
+
+    Private Shared Function GetBottomPagesControl(ByVal form As MainForm) As Control
+        Return form.SplitContainer2
+    End Function
+
+    Private Shared Function GetBottomPagesHost(ByVal form As MainForm) As Control
+        Return form.SplitContainer1.Panel2
+    End Function
+
 End Class

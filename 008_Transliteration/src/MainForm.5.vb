@@ -117,7 +117,7 @@ Partial Public Class MainForm
 
     Public Sub SyncSliderValue()
         ' The slider holds the zoom as a percentage, for example 0.75 gives 75 and 1.5 gives 150.
-        scale.Value = CInt(Me.PrintPreviewDialog1.PrintPreviewControl.Zoom * 100)
+        PrintPreviewZoomSlider.Value = CInt(Me.PrintPreviewDialog1.PrintPreviewControl.Zoom * 100)
     End Sub
 
     Public Sub RefreshPrinterList()
@@ -135,7 +135,7 @@ Partial Public Class MainForm
         printForm.btnok.Text = CipherKeyLoader.DecodeString(20536)
         ' Items are copied before this line, so the current printer name can be matched in the
         ' list.
-        printForm.listCombo.SelectedItem = CurrentPrinter.PrinterName
+        printForm.listCombo.SelectedItem = PrntDoc.PrinterSettings.PrinterName
         printForm.ShowDialog()
     End Sub
 
@@ -213,7 +213,7 @@ Partial Public Class MainForm
     Public Sub InitializeSlider()
         ' The slider handler is attached before the first preview is built, so the first
         ' ApplyPageSetup already raises it.
-        AddHandler scale.ValueChanged, AddressOf OnSliderValueChanged
+        AddHandler PrintPreviewZoomSlider.ValueChanged, AddressOf OnSliderValueChanged
         BuildPaperSizeButtons()
         LoadPrinterButtons()
         Me.PrintPreviewDialog1.Document = PrntDoc
@@ -227,4 +227,48 @@ Partial Public Class MainForm
         End Try
         GC.Collect()
     End Sub
+
+    ''' <summary>
+    ''' Prints the print basket from the current line on, as many lines as fit on the page, and asks
+    ''' for another page while lines remain.
+    ''' </summary>
+    Private Sub OnPrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+        Dim lineHeight As Single = _printFont.GetHeight(e.Graphics)
+        Dim y As Single = e.MarginBounds.Top
+        Using brush As New SolidBrush(_printColor)
+            While CurrentLine < ListBox1.Items.Count AndAlso y + lineHeight <= e.MarginBounds.Bottom
+                e.Graphics.DrawString(CStr(ListBox1.Items(CurrentLine)), _printFont, brush, e.MarginBounds.Left, y)
+                y += lineHeight
+                CurrentLine += 1
+            End While
+        End Using
+        _pageCounter += 1
+        e.HasMorePages = CurrentLine < ListBox1.Items.Count
+    End Sub
+
+    Private Sub OnSliderValueChanged(ByVal sender As Object, ByVal e As EventArgs)
+        ' The inverse of SyncSliderValue: 150 gives a zoom of 1.5.
+        Me.PrintPreviewDialog1.PrintPreviewControl.Zoom = PrintPreviewZoomSlider.Value / 100
+    End Sub
+
+    Private Sub btnlandscape_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnlandscape.Click
+        RefreshOrientationText(True)
+    End Sub
+
+    Private Sub btnportrait_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnportrait.Click
+        RefreshOrientationText(False)
+    End Sub
+
+    Private Sub btnpagesetup_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnpagesetup.Click
+        SetupControls()
+    End Sub
+
+    Private Sub btneditprintbasket_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btneditprintbasket.Click
+        RefreshPrinterList()
+    End Sub
+
+    Private Sub BACKSTAGE_PRINT_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BACKSTAGE_PRINT.Click
+        PrntDoc.Print()
+    End Sub
+
 End Class

@@ -335,7 +335,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private _entries As EntryItem()
 
-    Private _listBox As Elegant.Ui.ListBox
+    Friend ListBox1 As Elegant.Ui.ListBox
 
     Private Const EncryptionKey As String = "ARMANARMANENCRYPT"
 
@@ -349,12 +349,6 @@ Partial Public Class MainForm
     ''' value staying in step with the outer array.
     ''' </summary>
     Public Const MaxDataSets As Integer = 20
-    ''' <summary>
-    ''' Jagged array: the outer array and each inner array are allocated separately. Until then the
-    ''' outer array is Nothing, and each unfilled slot of an allocated outer array is also Nothing,
-    ''' so each level needs its own check.
-    ''' </summary>
-    Public _dataSets()() As RibbonItem
     Public Gallery As GalleryHandler
     ''' <summary>
     ''' Starts at 0, which is also a valid first index. It cannot by itself tell "nothing selected"
@@ -441,13 +435,130 @@ Partial Public Class MainForm
     Private Const LOGPIXELSX As Integer = 88
 
     ''' <summary>
-    ''' Shared, so one value serves every MainForm instance. It stays 0 until assigned, and any
+    ''' Shared, so one value serves every MainForm instance. It stays -1 until queried, and any
     ''' point-to-pixel conversion must not run before then. Example: at 96 dpi a 12 pt font is 12 *
     ''' 96 / 72 = 16 pixels, and at 144 dpi it is 24 pixels.
     ''' </summary>
-    Private Shared _dotsPerInch As Integer
+    Private Shared _dotsPerInch As Integer = -1
 
     Public Translation As TranslationState
 
+
+
+    Private Function GetStartupState() As Object
+        ' The window opens in the mode of its first tab.
+        Return FormState.Home
+    End Function
+
+    Private Sub LoadSettings()
+        sp_SearchButtonSelection()
+        sp_Can_Search_with_Keyboard()
+        ApplyUserSettings()
+    End Sub
+
+    Private Sub LoadDataSets()
+        ' The Shahnameh chapters are the first data set; the document host lists them.
+        _dataSets(0) = New StoryLibrary().BuildEntries().Select(Function(entry) New RibbonItem With {.Text = entry.Title, .Value = entry}).ToArray()
+        DocumentControl.Chapters.Items.AddRange(_dataSets(0))
+    End Sub
+
+    Private Sub InitializeGalleries()
+        Gallery = _galleryHandler
+    End Sub
+
+    Private Sub InitializeTrayIcon()
+        _trayMenu = _trayMenuHandler
+        TrayNotify.Icon = Icon
+        TrayNotify.Visible = True
+    End Sub
+
+    Private Sub InitializeStatusBar()
+        sp_HideProgress()
+        lblversion.Text = Application.ProductVersion
+    End Sub
+
+    Private Sub ApplyFontSettings()
+        FontOptions = _fontSettings
+        _printFont = _textFont
+        cmbfonts.Text = _textFont.Name
+        cmbsize.Text = CStr(_textFont.SizeInPoints)
+    End Sub
+
+    Private Sub ApplyColors()
+        _printColor = _textColor
+        BackColor = _backgroundColor
+    End Sub
+
+    Private Sub RestoreWindowState()
+        _formState = CType(_startupState, FormState)
+        ParsRibbon.CurrentTabPage = Ribbon_Home
+    End Sub
+
+    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        ApplyPanelLayout()
+        ApplyRightToLeft()
+    End Sub
+
+    Private Sub MainForm_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        TrayNotify.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' The window's mode follows the selected tab, and the routines that depend on the mode run
+    ''' on each change.
+    ''' </summary>
+    Private Sub ParsRibbon_CurrentTabPageChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ParsRibbon.CurrentTabPageChanged
+        ShowBackstage(False)
+        If ParsRibbon.CurrentTabPage Is Ribbon_Home Then
+            _formState = FormState.Home
+        ElseIf ParsRibbon.CurrentTabPage Is Ribbon_Palayeshgar Then
+            _formState = FormState.Refiner
+        ElseIf ParsRibbon.CurrentTabPage Is Ribbon_Shahnameh Then
+            _formState = FormState.Viewer
+        ElseIf ParsRibbon.CurrentTabPage Is Ribbon_Names Then
+            _formState = FormState.Names
+        End If
+        UpdateRibbonCaptions()
+        UpdateItemVisibility()
+        InitializeLayout()
+        RefreshStatusBar()
+    End Sub
+
+    Private Sub ParsRibbon_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles ParsRibbon.MouseClick
+        ShowBackstage(False)
+    End Sub
+
+    Private Sub ShowBackstage(ByVal visible As Boolean)
+        Main_Container.Visible = Not visible
+        Backstage_Ribbon.Visible = visible
+    End Sub
+
+    Private Sub appprintpreview_Click(ByVal sender As Object, ByVal e As EventArgs) Handles appprintpreview.Click
+        ShowBackstage(True)
+        Backstage_Ribbon.CurrentPage = BACKSTAGEPAGE_PRINT
+        If Not _isInitialized Then
+            _isInitialized = True
+            InitializeSlider()
+        End If
+    End Sub
+
+    Private Sub btnpinglish_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnpinglish.Click, Tray_Pinglish.Click
+        My.Forms.EditorForm.Show()
+    End Sub
+
+    Private Sub btnshahnameh_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnshahnameh.Click
+        ParsRibbon.CurrentTabPage = Ribbon_Shahnameh
+        DocumentControl.Visible = True
+    End Sub
+
+    Private Sub Tray_ShowMain_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tray_ShowMain.Click
+        Show()
+        WindowState = FormWindowState.Normal
+        Activate()
+    End Sub
+
+    Private Sub Tray_Exit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tray_Exit.Click
+        Close()
+    End Sub
 
 End Class
