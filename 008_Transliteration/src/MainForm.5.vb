@@ -233,6 +233,8 @@ Partial Public Class MainForm
     ''' for another page while lines remain.
     ''' </summary>
     Private Sub OnPrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+        ' Mono's PostScript printer graphics draws a unit as a point, not as the hundredth of an inch the bounds use.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrntDoc.PrintController.IsPreview Then e.Graphics.ScaleTransform(0.72F, 0.72F)
         Dim lineHeight As Single = _printFont.GetHeight(e.Graphics)
         Dim y As Single = e.MarginBounds.Top
         Using brush As New SolidBrush(_printColor)
@@ -268,6 +270,12 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub BACKSTAGE_PRINT_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BACKSTAGE_PRINT.Click
+        PrintBasket()
+    End Sub
+
+    Friend Sub PrintBasket()
+        ' Mono's preview leaves its own preview controller on the document; this one prints to the printer.
+        PrntDoc.PrintController = New StandardPrintController()
         PrntDoc.Print()
     End Sub
 

@@ -52,6 +52,6 @@ Public Class PrintWindow
 
     Private Sub btnprint_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnprint.Click
         btnok_Click(sender, e)
-        Application.OpenForms.OfType(Of MainForm)().First().PrntDoc.Print()
+        Application.OpenForms.OfType(Of MainForm)().First().PrintBasket()
     End Sub
 End Class
