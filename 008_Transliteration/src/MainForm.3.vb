@@ -79,6 +79,11 @@ Partial Public Class MainForm
             .Enabled = True
         End With
         _translationState.Initialize()
+        ' The public names hold the same helpers as the private fields.
+        Scripts = _scriptHelpers
+        ClipboardManager = _clipboardHelper
+        TextAnalysis = _textAnalysisHandler
+        Translation = _translationState
         ' These steps run after InitializeComponent, so the designer controls exist by the time
         ' the settings, galleries, tray icon and status bar are set up.
         LoadSettings()

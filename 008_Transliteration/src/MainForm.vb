@@ -549,6 +549,7 @@ Partial Public Class MainForm
     Private Sub btnshahnameh_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnshahnameh.Click
         ParsRibbon.CurrentTabPage = Ribbon_Shahnameh
         DocumentControl.Visible = True
+        DocumentControl.BringToFront()
     End Sub
 
     Private Sub Tray_ShowMain_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tray_ShowMain.Click

@@ -38,4 +38,18 @@ Public Class MainWindowTests
             Application.OpenForms.OfType(Of EditorForm)().Single().Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ShahnamehButtonListsTheChaptersAndShowsTheChosenOne()
+        Using form As New MainForm()
+            form.Show()
+            form.btnshahnameh.PerformClick()
+            Assert.Same(form.Ribbon_Shahnameh, form.ParsRibbon.CurrentTabPage)
+            Assert.True(form.DocumentControl.Visible)
+            Assert.Equal(71, form.DocumentControl.Chapters.Items.Count)
+            form.DocumentControl.Chapters.SelectedIndex = 3
+            Assert.Contains(CStr(ChrW(&H6F1)), form.DocumentControl.Viewer.Text)
+            Assert.Contains("Goftarandarafarineshmardom line 1", form.DocumentControl.Viewer.Text)
+        End Using
+    End Sub
 End Class
