@@ -101,7 +101,15 @@ namespace Elegant.Ui
         public PopupMenu()
         {
             Items = new PopupMenuItems(this);
-            LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow;
+            // Mono cannot lay out a drop-down in its vertical stack layout; a top-down flow it can.
+            LayoutStyle = ToolStripLayoutStyle.Flow;
+            ((FlowLayoutSettings)LayoutSettings).FlowDirection = FlowDirection.TopDown;
+        }
+
+        /// <summary>Wraps into a further column at the screen's height, so every item stays on screen.</summary>
+        public override Size GetPreferredSize(Size proposedSize)
+        {
+            return base.GetPreferredSize(new Size(proposedSize.Width, Screen.PrimaryScreen.WorkingArea.Height));
         }
 
         public new PopupMenuItems Items { get; private set; }

@@ -84,6 +84,25 @@ Public Class PrintPageTests
     End Sub
 
     <Fact>
+    Public Sub EachDropDownOpensOnScreenAndItsItemChoosesOrientationPaperAndPrinter()
+        Using form = OpenPrintPage()
+            Dim choose = Sub(drop As Elegant.Ui.DropDown, item As Control)
+                             drop.PerformClick()
+                             Assert.True(drop.Popup.Visible)
+                             Assert.All(drop.Popup.Items, Sub(i) Assert.True(Screen.PrimaryScreen.WorkingArea.Contains(i.RectangleToScreen(i.ClientRectangle))))
+                             ClickToggle(item)
+                             drop.Popup.Close()
+                         End Sub
+            choose(form.dropdownorientation, form.btnlandscape)
+            choose(form.dropdownpapersize, form.PopupMenu8.Items.First(Function(b) b.Text = "A5"))
+            choose(form.dropdownprinter, form.PopupMenu9.Items.First(Function(b) b.Text = "PDF"))
+            Assert.True(form.PrntDoc.DefaultPageSettings.Landscape)
+            Assert.Equal("A5", form.PrntDoc.DefaultPageSettings.PaperSize.PaperName)
+            Assert.Equal("PDF", form.PrntDoc.PrinterSettings.PrinterName)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PaperSizesReadInCentimetresAt96DotsPerInch()
         Assert.Equal(96, MainForm.QueryDotsPerInch())
         Using form = OpenPrintPage()
