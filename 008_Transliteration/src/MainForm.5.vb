@@ -67,6 +67,8 @@ Partial Public Class MainForm
         Me.PrintPreviewDialog1.PrintPreviewControl.StartPage = 0
         Me.PrintPreviewDialog1.PrintPreviewControl.Parent = Me.PrintPreviewContainer
         Me.PrintPreviewDialog1.PrintPreviewControl.Dock = DockStyle.Fill
+        ' Mono's preview control leaves its own preview controller on the document, which would starve this new one.
+        PrntDoc.PrintController = New StandardPrintController()
         Me.PrintPreviewDialog1.Document = PrntDoc
         ' Minimized, zero opacity and then hidden: Show creates the dialog's handles so the
         ' reparented control can render, but the dialog itself never appears on screen.
@@ -137,6 +139,7 @@ Partial Public Class MainForm
         ' list.
         printForm.listCombo.SelectedItem = PrntDoc.PrinterSettings.PrinterName
         printForm.ShowDialog()
+        Me.PrintPreviewDialog1.PrintPreviewControl.InvalidatePreview()
     End Sub
 
     Public Sub BuildPaperSizeButtons()

@@ -1,3 +1,4 @@
+Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.IO.Compression
 Imports System.Reflection
@@ -35,6 +36,14 @@ Public Class PrintPageTests
     Private Shared Sub ClickToggle(button As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(button, {EventArgs.Empty})
     End Sub
+
+    ' Counts the dark pixels the preview control draws: the basket's text on its white page.
+    Private Shared Function DarkPixels(preview As PrintPreviewControl) As Integer
+        Using picture As New Bitmap(preview.Width, preview.Height)
+            preview.DrawToBitmap(picture, New Rectangle(Point.Empty, preview.Size))
+            Return Enumerable.Range(0, picture.Width * picture.Height).Count(Function(i) picture.GetPixel(i Mod picture.Width, i \ picture.Width).GetBrightness() < 0.5)
+        End Using
+    End Function
 
     ' Runs the print and waits, at most a minute, for the new PDF to be written out; returns its page count.
     Private Shared Function PrintedPages(print As Action) As Integer
@@ -99,6 +108,25 @@ Public Class PrintPageTests
             Assert.True(form.PrntDoc.DefaultPageSettings.Landscape)
             Assert.Equal("A5", form.PrntDoc.DefaultPageSettings.PaperSize.PaperName)
             Assert.Equal("PDF", form.PrntDoc.PrinterSettings.PrinterName)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PreviewDrawsTheBasketAfterItsDialogAndAfterARebuild()
+        Using form = OpenPrintPage(), timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       timer.Stop()
+                                       Dim basket = Application.OpenForms.OfType(Of PrintWindow)().Single()
+                                       basket.txtline.Text = "salam donya"
+                                       basket.btnadd.PerformClick()
+                                       basket.btnok.PerformClick()
+                                   End Sub
+            Assert.Equal(0, DarkPixels(Preview(form)))
+            timer.Start()
+            form.btneditprintbasket.PerformClick()
+            Assert.True(DarkPixels(Preview(form)) > 0)
+            ClickToggle(form.btnlandscape)
+            Assert.True(DarkPixels(Preview(form)) > 0)
         End Using
     End Sub
 
