@@ -140,17 +140,17 @@ Partial Public Class MainForm
         printForm.listCombo.SelectedItem = PrntDoc.PrinterSettings.PrinterName
         printForm.ShowDialog()
         Me.PrintPreviewDialog1.PrintPreviewControl.InvalidatePreview()
+        printForm.Dispose()
     End Sub
 
     Public Sub BuildPaperSizeButtons()
-        Dim dpi As Integer = QueryDotsPerInch()
         For Each pms As PaperSize In PrntDoc.PrinterSettings.PaperSizes
             Dim pmButton As Elegant.Ui.ToggleButton = New Elegant.Ui.ToggleButton()
             pmButton.Id = CipherKeyLoader.DecodeString(20556)
             pmButton.KeyTip = CipherKeyLoader.DecodeString(20560)
-            ' Each side is divided by the screen DPI and multiplied by 2.54, for example 850 at 96
-            ' DPI gives 22.49.
-            pmButton.DescriptionText = CStr(Math.Round(pms.Width / dpi * 2.54, 2)) & CipherKeyLoader.DecodeString(20564) & CStr(Math.Round(pms.Height / dpi * 2.54, 2)) & CipherKeyLoader.DecodeString(20568)
+            ' Each side is in hundredths of an inch and is multiplied by 2.54 / 100, for example 850
+            ' gives 21.59.
+            pmButton.DescriptionText = CStr(Math.Round(pms.Width / 100 * 2.54, 2)) & CipherKeyLoader.DecodeString(20564) & CStr(Math.Round(pms.Height / 100 * 2.54, 2)) & CipherKeyLoader.DecodeString(20568)
             pmButton.Text = pms.PaperName
             pmButton.Font = New Font(CipherKeyLoader.DecodeString(20572), 12, FontStyle.Regular, GraphicsUnit.Pixel)
             pmButton.Tag = pms

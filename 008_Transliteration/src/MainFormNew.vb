@@ -47,6 +47,7 @@ Public Class ToolStripColorRenderer
         arcRect.X = bounds.Left
         g.DrawArc(pen, arcRect, 90.0F, 90.0F)
         g.DrawLine(pen, x, y + CInt(radius / 2), x, y + height - CInt(radius / 2))
+        pen.Dispose()
     End Sub
 
     Protected Overrides Sub Initialize(toolStrip As ToolStrip)
@@ -89,7 +90,9 @@ Public Class ToolStripColorRenderer
 
         ' The solid base goes first because GradientDarkEnd is partly transparent white.
         ' Without the base, the middle band would blend with whatever was painted before.
-        e.Graphics.FillRectangle(New SolidBrush(GradientDarkStart), e.AffectedBounds)
+        Using baseBrush As New SolidBrush(GradientDarkStart)
+            e.Graphics.FillRectangle(baseBrush, e.AffectedBounds)
+        End Using
         e.Graphics.FillRectangle(topBrush, topRect)
         e.Graphics.FillRectangle(middleBrush, middleRect)
         ' The horizontal overlay goes last, fading from clear on the left to a translucent
@@ -102,6 +105,11 @@ Public Class ToolStripColorRenderer
         ' For a height of 32, the border runs from row 1 to row 29.
         Dim borderRect As New Rectangle(0, 1, e.ToolStrip.Width - 1, e.ToolStrip.Height - 4)
         g.DrawRectangle(borderPen, borderRect)
+        borderPen.Dispose()
+        topBrush.Dispose()
+        middleBrush.Dispose()
+        bottomBrush.Dispose()
+        overlayBrush.Dispose()
     End Sub
 
     Protected Overrides Sub OnRenderToolStripPanelBackground(e As ToolStripPanelRenderEventArgs)
@@ -116,6 +124,8 @@ Public Class ToolStripColorRenderer
 
         e.Graphics.FillRectangle(topBrush, topRect)
         e.Graphics.FillRectangle(bottomBrush, bottomRect)
+        topBrush.Dispose()
+        bottomBrush.Dispose()
     End Sub
 End Class
 
@@ -173,5 +183,6 @@ Friend Module ThemeColors
         arcRect.X = bounds.Left
         g.DrawArc(pen, arcRect, 90.0F, 90.0F)
         g.DrawLine(pen, x, y + CInt(radius / 2), x, y + height - CInt(radius / 2))
+        pen.Dispose()
     End Sub
 End Module

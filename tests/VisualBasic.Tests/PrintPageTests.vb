@@ -131,13 +131,13 @@ Public Class PrintPageTests
     End Sub
 
     <Fact>
-    Public Sub PaperSizesReadInCentimetresAt96DotsPerInch()
+    Public Sub PaperSizesReadInCentimetresFromHundredthsOfAnInchAt96DotsPerInch()
         Assert.Equal(96, MainForm.QueryDotsPerInch())
         Using form = OpenPrintPage()
             For Each button As CheckBox In form.PopupMenu8.Items
                 Dim paper = CType(button.Tag, PaperSize)
                 Assert.Equal(paper.PaperName, button.Text)
-                Assert.StartsWith(CStr(Math.Round(paper.Width / 96 * 2.54, 2)), CType(button, Elegant.Ui.ToggleButton).DescriptionText)
+                Assert.StartsWith(CStr(Math.Round(paper.Width / 100 * 2.54, 2)), CType(button, Elegant.Ui.ToggleButton).DescriptionText)
             Next
         End Using
     End Sub
