@@ -57,6 +57,7 @@ namespace Elegant.Ui.Grid.Theme.System
                 // Pure magenta pixels in the bitmap are treated as transparent.
                 imageAttributes.SetColorKey(Color.FromArgb(255, 0, 255), Color.FromArgb(255, 0, 255));
                 g.DrawImage(image, bounds, 0, 0, image.Width, image.Height, GraphicsUnit.Pixel, imageAttributes);
+                imageAttributes.Dispose();
             }
         }
         #endregion Methods
