@@ -48,7 +48,7 @@ Public Class Main
         Try
 
             For Each p As Process In Process.GetProcesses()
-                If p.ProcessName.ToString.ToLower = "parsi ra pas bedarim" Then p.Kill()
+                If p.ProcessName.ToString.ToLower = "parsi ra pas bedarim" Then p.Kill() : p.WaitForExit()
             Next
             Call Extract()
             If noupdate = True Then GoTo go
@@ -76,7 +76,7 @@ go:
 
         If failed = True Then
             If File.Exists(Application.StartupPath + "\reportf") = False Then
-                File.Create(Application.StartupPath + "\reportf")
+                File.Create(Application.StartupPath + "\reportf").Close()
             End If
         End If
 
