@@ -1,13 +1,10 @@
 Partial Public Class ThemedMenuStrip
     Inherits MenuStrip
-    Partial Public Class SilverColorTable2
+    Partial Public Class SilverColorTable
         Inherits ProfessionalColorTable
         ''' <summary>
-        ''' Only the members below are overridden. Button, check, grip, image margin, menu strip and
-        ''' menu item selection colors fall through to ProfessionalColorTable, so they keep its
-        ''' defaults instead of this silver palette. Every value uses three-argument Color.FromArgb,
-        ''' which makes the color fully opaque and throws ArgumentException if a component is
-        ''' outside 0 to 255.
+        ''' Every value uses three-argument Color.FromArgb, which makes the color fully opaque and
+        ''' throws ArgumentException if a component is outside 0 to 255.
         ''' </summary>
         Public Overrides ReadOnly Property MenuItemPressedGradientBegin As Color
             Get
@@ -154,8 +151,8 @@ Partial Public Class ThemedMenuStrip
         End Property
     End Class
     ''' <summary>
-    ''' Unlike the silver table, this one also sets button, check, grip, image margin and menu strip
-    ''' colors, so few members are left to the ProfessionalColorTable defaults.
+    ''' This one sets button, check, grip, image margin and menu strip colors, so few members are
+    ''' left to the ProfessionalColorTable defaults.
     ''' </summary>
     Public Class ClassicColorTable
         Inherits ProfessionalColorTable

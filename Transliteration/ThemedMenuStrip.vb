@@ -558,10 +558,8 @@ Partial Public Class ThemedMenuStrip
         Inherits ProfessionalColorTable
 
         ''' <summary>
-        ''' Silver scheme. It overrides only button, check, grip, image-margin, menu strip and menu
-        ''' item colours. Separators, MenuBorder, ToolStripBorder, the tool strip and panel
-        ''' gradients and the selected-item gradient all come from ProfessionalColorTable, so they
-        ''' do not follow this palette.
+        ''' Silver scheme. MenuBorder and the selected-item gradient come from
+        ''' ProfessionalColorTable, so they do not follow this palette.
         ''' </summary>
         Public Sub New()
         End Sub
