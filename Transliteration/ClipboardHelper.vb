@@ -14,7 +14,7 @@ Public Class ClipboardHelper
     ''' Gives the number back in Persian digits: each 0 to 9 becomes ۰ to ۹ (U+06F0 to U+06F9),
     ''' and any other character stays as it is.
     ''' </summary>
-    Public Function gps(ByVal number As String) As String
+    Public Function ToPersianDigits(ByVal number As String) As String
         Dim digits As Char() = number.ToCharArray()
         For i As Integer = 0 To digits.Length - 1
             If digits(i) >= "0"c AndAlso digits(i) <= "9"c Then
