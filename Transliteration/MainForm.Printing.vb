@@ -22,7 +22,7 @@ Partial Public Class MainForm
         Try
             Dim lhDC As IntPtr = CreateDC(CipherKeyLoader.DecodeString(20512), Nothing, Nothing, IntPtr.Zero)
             If lhDC <> IntPtr.Zero Then
-                _dotsPerInch = GetDeviceCaps(lhDC, 88)
+                _dotsPerInch = GetDeviceCaps(lhDC, LOGPIXELSX)
                 If _dotsPerInch = 0 Then
                     _dotsPerInch = 96
                 End If

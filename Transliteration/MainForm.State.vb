@@ -4,56 +4,56 @@ Imports RegistryUtils
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Private dui As FormState
-    Private duk() As String
+    Private _searchButtonState As FormState
+    Private _shahnameBookmarks() As String
 
-    Private dus As Integer
+    Private _bottomFormPages As Integer
     Private WithEvents KHOOK As KeyboardLowLevelHook
     Private WithEvents RegMonitor_QuickTranslate As RegistryMonitor
 
-    Private dvy As PrintPreviewDialog
+    Private _prnPreviewDialog As PrintPreviewDialog
 
     Public Sub sup_PrnPreviewDialog(ByVal as_PrnPreviewDialog As PrintPreviewDialog)
-        dvy = as_PrnPreviewDialog
+        _prnPreviewDialog = as_PrnPreviewDialog
     End Sub
 
     Public Function fup_BottomFormPages() As Integer
 
-        Return dus
+        Return _bottomFormPages
     End Function
 
     Public Sub sup_BottomFormPages(ByVal as_BottomFormPages As Integer)
-        dus = as_BottomFormPages
+        _bottomFormPages = as_BottomFormPages
     End Sub
 
-    Private dwb As Elegant.Ui.ColorDialog
+    Private _selectedColorDialog As Elegant.Ui.ColorDialog
 
     Public Function fup_ColorDialog() As Elegant.Ui.ColorDialog
-        Return dwb
+        Return _selectedColorDialog
     End Function
 
     Public Sub sup_ColorDialog(ByVal as_ColorDialog As Elegant.Ui.ColorDialog)
-        dwb = as_ColorDialog
+        _selectedColorDialog = as_ColorDialog
     End Sub
 
-    Private dwc As Font
+    Private _commandFont As Font
 
     Public Function fup_CommandFont() As Font
-        Return dwc
+        Return _commandFont
     End Function
 
     Public Sub sup_CommandFont(ByVal as_CommandFont As Font)
-        dwc = as_CommandFont
+        _commandFont = as_CommandFont
     End Sub
 
-    Private dwd As Color
+    Private _commandColor As Color
 
     Public Function fup_CommandColor() As Color
-        Return dwd
+        Return _commandColor
     End Function
 
     Public Sub sup_CommandColor(ByVal as_CommandColor As Color)
-        dwd = as_CommandColor
+        _commandColor = as_CommandColor
     End Sub
 
     Public Function fup_SearchUtility() As PopupHandler
@@ -72,18 +72,18 @@ Partial Public Class MainForm
 
 
     Public Function fup_BtnTextEdit() As FormState
-        Return Me.dui
+        Return Me._searchButtonState
     End Function
 
     ''' <summary>
     ''' Writes 1 to 6 in the same order that sp_SearchButtonSelection reads back, so the two tables
     ''' must stay in step. A FormState not listed stores 0. Only the stored setting changes here;
-    ''' dui is set from it in sp_SearchButtonSelection.
+    ''' _searchButtonState is set from it in sp_SearchButtonSelection.
     ''' </summary>
-    Public Sub sup_BtnTextEdit(ByVal _el As FormState)
+    Public Sub sup_BtnTextEdit(ByVal as_BtnTextEdit As FormState)
         Dim ButtonIndex As Integer = 0
 
-        Select Case _el
+        Select Case as_BtnTextEdit
             Case FormState.TITLE
                 ButtonIndex = 1
 
@@ -109,12 +109,13 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Same numbering as sup_BtnTextEdit. Returns 0 when dui matches none of the listed states.
+    ''' Same numbering as sup_BtnTextEdit. Returns 0 when _searchButtonState matches none of the
+    ''' listed states.
     ''' </summary>
     Public Function fp_SearchButtonSelection() As Integer
         Dim R As Integer = 0
 
-        Select Case Me.dui
+        Select Case Me._searchButtonState
 
             Case FormState.TITLE
                 R = 1
@@ -137,8 +138,8 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' A positive Index overrides the stored setting. Any value above 6 or below 0 is reset to 1
-    ''' and saved. A value of 0 passes that check but matches no case, so dui keeps its current
-    ''' value.
+    ''' and saved. A value of 0 passes that check but matches no case, so _searchButtonState keeps
+    ''' its current value.
     ''' </summary>
     Private Sub sp_SearchButtonSelection(Optional ByVal Index As Integer = -1)
         Dim ButtonIndex As Integer = GetSearchButtonIndex(My.Settings)
@@ -156,17 +157,17 @@ Partial Public Class MainForm
         Select Case ButtonIndex
 
             Case 1
-                Me.dui = FormState.TITLE
+                Me._searchButtonState = FormState.TITLE
             Case 2
-                Me.dui = FormState.ACCURACY
+                Me._searchButtonState = FormState.ACCURACY
             Case 3
-                Me.dui = FormState.DOMAIN
+                Me._searchButtonState = FormState.DOMAIN
             Case 4
-                Me.dui = FormState.WORDS
+                Me._searchButtonState = FormState.WORDS
             Case 5
-                Me.dui = FormState.AUTHOR
+                Me._searchButtonState = FormState.AUTHOR
             Case 6
-                Me.dui = FormState.TOPIC
+                Me._searchButtonState = FormState.TOPIC
         End Select
 
 
@@ -212,8 +213,8 @@ Partial Public Class MainForm
     End Function
 
     ''' <summary>
-    ''' If duk is Nothing, reading its Length throws, the exception is caught, and the result is
-    ''' False. Nothing entries are skipped.
+    ''' If _shahnameBookmarks is Nothing, reading its Length throws, the exception is caught, and
+    ''' the result is False. Nothing entries are skipped.
     ''' </summary>
     Public Function fpBookmark_Find_Shahname(ByVal as_Sender_Text As String) As Boolean
         Dim IsFind As Boolean
@@ -221,7 +222,7 @@ Partial Public Class MainForm
         Dim li_item As String = Nothing
         Dim I As Integer
         Try
-            ARR = Me.duk
+            ARR = Me._shahnameBookmarks
             For I = 0 To ARR.Length - 1
                 li_item = ARR(I)
 
@@ -268,7 +269,7 @@ Partial Public Class MainForm
     End Function
 
     Public Function fp_Is_Ariz_Visible() As Boolean
-        Return IIf(GetMainRibbon(Me).CurrentTabPage Is GetArizTabPage(Me), True, False)
+        Return GetMainRibbon(Me).CurrentTabPage Is GetArizTabPage(Me)
     End Function
 
     Public Sub sp_SetBottomPages_Control_Visible(ByVal IsVisible As Boolean)
