@@ -31,19 +31,19 @@ Partial Public Class MainForm
             Return
         End If
         ' SelectedCode is read only after OK, so a closed or cancelled dialog keeps -1.
-        SetResultCode(CType(ResolveAuditForm(GetForms()), AuditWindow).SelectedCode)
+        SetResultCode(ResolveAuditForm(GetForms()).SelectedCode)
         Dim remember As Boolean = IsOptionChecked(GetRememberOption(ResolveAuditForm(GetForms())))
         ' Save comes after the code is stored and the flag cleared, so the write includes
         ' both.
         If remember Then
             StoreSelectedCode(GetSettings(), CType(GetForms(), App.Hosting.AppServices.FormCollection).GetAuditForm().SelectedCode)
             SetSettingsFlag(My.Settings, False)
-            CType(GetSettings(), System.Configuration.ApplicationSettingsBase).Save()
+            GetSettings().Save()
         End If
     End Sub
 
     Public Sub ApplyPanelLayout()
-        Dim panel As Elegant.Ui.Panel = CType(GetMainPanel(Me), Elegant.Ui.Panel)
+        Dim panel As Elegant.Ui.Panel = GetMainPanel(Me)
         ' Controls join the panel in this order: header, content, host, footer. Keep it, since
         ' the collection order follows it.
         AddToCollection(GetControlCollection(panel), GetHeaderControl(Me))
