@@ -48,7 +48,7 @@ Public Class Main
         Try
 
             For Each p As Process In Process.GetProcesses()
-                If p.ProcessName.ToString.ToLower = "parsi ra pas bedarim" Then p.Kill() : p.WaitForExit()
+                If p.ProcessName.ToLower = "parsi ra pas bedarim" Then p.Kill() : p.WaitForExit()
             Next
             Call Extract()
             If noupdate = True Then GoTo go
