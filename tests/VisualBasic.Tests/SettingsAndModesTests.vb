@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports Transliteration
 Imports Settings = Transliteration.My.MySettings
 
-' The main window's settings and modes (issue 7). Mono's settings provider puts user.config under
+' The main window's settings and modes. Mono's settings provider puts user.config under
 ' LocalApplicationData, which is XDG_DATA_HOME when set, so this run keeps it in a temporary folder
 ' that each test empties. A provider fixes its folder when first used, so the settings get a new one.
 Public Class SettingsAndModesTests
