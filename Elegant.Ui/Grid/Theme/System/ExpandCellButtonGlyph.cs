@@ -35,8 +35,8 @@ namespace Elegant.Ui.Grid.Theme.System
                 {
                     // The horizontal bar sits one pixel above the middle; for a 9-pixel high inner
                     // rectangle at Y 0 it falls on row 3.
-                    int _y = bounds.Y + (bounds.Height / 2) - 1;
-                    g.DrawLine(pen, bounds.X, _y, bounds.Right - 2, _y);
+                    int y = bounds.Y + (bounds.Height / 2) - 1;
+                    g.DrawLine(pen, bounds.X, y, bounds.Right - 2, y);
                     // The vertical bar turns the minus into a plus, so a collapsed row shows a
                     // plus.
                     if (!Expanded)
