@@ -42,13 +42,13 @@ namespace Elegant.Ui.Grid.Theme.System
 
         #region Private Methods (1)
 
-        private static void DrawSortArrow(Graphics g, int _x, int _y, int _width, int _height, bool ascending, Pen lightPen, Pen shadowPen)
+        private static void DrawSortArrow(Graphics g, int boundsX, int boundsY, int boundsWidth, int boundsHeight, bool ascending, Pen lightPen, Pen shadowPen)
         {
             // Empty or negative areas draw nothing.
-            if (_width <= 0 ||
-                _height <= 0)
+            if (boundsWidth <= 0 ||
+                boundsHeight <= 0)
                 return;
-            int x = _x + 2, y = _y + 2, width = _width - 4, height = _height - 4, delta;
+            int x = boundsX + 2, y = boundsY + 2, width = boundsWidth - 4, height = boundsHeight - 4, delta;
             // Shrinks the longer side to make the arrow area square and centres it; for width 12
             // and height 8, delta is 4, so x moves by 2 and width becomes 8.
             if (width > height)
