@@ -79,8 +79,8 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
         private Glyph _GroupHeaderUpperBorderLineGlyph;
 
         /// <summary>
-        /// Same values as the literal paddings in the group header getters; changing this field
-        /// alone does not change how those headers are drawn.
+        /// Shared by all four group header states, so their images must keep the same fixed
+        /// border.
         /// </summary>
         private readonly Padding GroupHeaderBackgroundNormalGlyphPadding = new Padding(1, 1, 0, 2);
 
@@ -163,11 +163,7 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
             {
                 if (_GroupHeaderBackgroundNormalGlyph == null)
                 {
-                    // Built as a literal instead of reusing
-                    // GroupHeaderBackgroundNormalGlyphPadding; keep both in step if the image
-                    // edges change.
-                    Padding padding = new Padding(1, 1, 0, 2);
-                    _GroupHeaderBackgroundNormalGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundNormal, padding);
+                    _GroupHeaderBackgroundNormalGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundNormal, GroupHeaderBackgroundNormalGlyphPadding);
                 }
                 return _GroupHeaderBackgroundNormalGlyph;
             }
@@ -179,8 +175,7 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
             {
                 if (_GroupHeaderBackgroundHoveredGlyph == null)
                 {
-                    Padding padding = new Padding(1, 1, 0, 2);
-                    _GroupHeaderBackgroundHoveredGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundHovered, padding);
+                    _GroupHeaderBackgroundHoveredGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundHovered, GroupHeaderBackgroundNormalGlyphPadding);
                 }
                 return _GroupHeaderBackgroundHoveredGlyph;
             }
@@ -196,8 +191,7 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
             {
                 if (_GroupHeaderBackgroundPressedGlyph == null)
                 {
-                    Padding padding = new Padding(1, 1, 0, 2);
-                    _GroupHeaderBackgroundPressedGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundHovered, padding);
+                    _GroupHeaderBackgroundPressedGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundHovered, GroupHeaderBackgroundNormalGlyphPadding);
                 }
                 return _GroupHeaderBackgroundPressedGlyph;
             }
@@ -213,8 +207,7 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
             {
                 if (_GroupHeaderBackgroundPressedHoveredGlyph == null)
                 {
-                    Padding padding = new Padding(1, 1, 0, 2);
-                    _GroupHeaderBackgroundPressedHoveredGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundHovered, padding);
+                    _GroupHeaderBackgroundPressedHoveredGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundHovered, GroupHeaderBackgroundNormalGlyphPadding);
                 }
                 return _GroupHeaderBackgroundPressedHoveredGlyph;
             }
