@@ -301,8 +301,7 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
                 {
                     // Only the top two pixels are kept fixed, matching the splitter image's upper
                     // edge.
-                    Padding padding = new Padding(0, 2, 0, 0);
-                    _OutlookHeadersSplitterBackgroundGlyph = new TextureGlyph(Resources.NavigationBarOutlookHeadersSplitterBackground, padding);
+                    _OutlookHeadersSplitterBackgroundGlyph = new TextureGlyph(Resources.NavigationBarOutlookHeadersSplitterBackground, new Padding(0, 2, 0, 0));
                 }
                 return _OutlookHeadersSplitterBackgroundGlyph;
             }
@@ -532,8 +531,7 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
                 {
                     // Normal drop-down keeps the caption's 1,1,0,1 border, while hovered and
                     // pressed states use no padding.
-                    Padding padding = new Padding(1, 1, 0, 1);
-                    _MinimizedContentDropDownBackgroundNormalGlyph = new TextureGlyph(Resources.NavigationBarMinimizedContentDropDownBackgroundNormal, padding);
+                    _MinimizedContentDropDownBackgroundNormalGlyph = new TextureGlyph(Resources.NavigationBarMinimizedContentDropDownBackgroundNormal, new Padding(1, 1, 0, 1));
                 }
                 return _MinimizedContentDropDownBackgroundNormalGlyph;
             }
