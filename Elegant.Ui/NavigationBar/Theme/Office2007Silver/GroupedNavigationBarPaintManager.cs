@@ -79,8 +79,8 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
         private Glyph _GroupHeaderUpperBorderLineGlyph;
 
         /// <summary>
-        /// Same values as the literal paddings in the group header getters; changing this field
-        /// alone does not change how those headers are drawn.
+        /// Shared by all four group header states, so their images must keep the same fixed
+        /// border.
         /// </summary>
         private readonly Padding GroupHeaderBackgroundNormalGlyphPadding = new Padding(1, 1, 0, 2);
 
@@ -163,11 +163,7 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
             {
                 if (_GroupHeaderBackgroundNormalGlyph == null)
                 {
-                    // Built as a literal instead of reusing
-                    // GroupHeaderBackgroundNormalGlyphPadding; keep both in step if the image
-                    // edges change.
-                    Padding padding = new Padding(1, 1, 0, 2);
-                    _GroupHeaderBackgroundNormalGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundNormal, padding);
+                    _GroupHeaderBackgroundNormalGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundNormal, GroupHeaderBackgroundNormalGlyphPadding);
                 }
                 return _GroupHeaderBackgroundNormalGlyph;
             }
@@ -179,8 +175,7 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
             {
                 if (_GroupHeaderBackgroundHoveredGlyph == null)
                 {
-                    Padding padding = new Padding(1, 1, 0, 2);
-                    _GroupHeaderBackgroundHoveredGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundHovered, padding);
+                    _GroupHeaderBackgroundHoveredGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundHovered, GroupHeaderBackgroundNormalGlyphPadding);
                 }
                 return _GroupHeaderBackgroundHoveredGlyph;
             }
@@ -196,8 +191,7 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
             {
                 if (_GroupHeaderBackgroundPressedGlyph == null)
                 {
-                    Padding padding = new Padding(1, 1, 0, 2);
-                    _GroupHeaderBackgroundPressedGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundHovered, padding);
+                    _GroupHeaderBackgroundPressedGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundHovered, GroupHeaderBackgroundNormalGlyphPadding);
                 }
                 return _GroupHeaderBackgroundPressedGlyph;
             }
@@ -213,8 +207,7 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
             {
                 if (_GroupHeaderBackgroundPressedHoveredGlyph == null)
                 {
-                    Padding padding = new Padding(1, 1, 0, 2);
-                    _GroupHeaderBackgroundPressedHoveredGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundHovered, padding);
+                    _GroupHeaderBackgroundPressedHoveredGlyph = new TextureGlyph(Resources.NavigationBarGroupHeaderBackgroundHovered, GroupHeaderBackgroundNormalGlyphPadding);
                 }
                 return _GroupHeaderBackgroundPressedHoveredGlyph;
             }
@@ -308,8 +301,7 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
                 {
                     // Only the top two pixels are kept fixed, matching the splitter image's upper
                     // edge.
-                    Padding padding = new Padding(0, 2, 0, 0);
-                    _OutlookHeadersSplitterBackgroundGlyph = new TextureGlyph(Resources.NavigationBarOutlookHeadersSplitterBackground, padding);
+                    _OutlookHeadersSplitterBackgroundGlyph = new TextureGlyph(Resources.NavigationBarOutlookHeadersSplitterBackground, new Padding(0, 2, 0, 0));
                 }
                 return _OutlookHeadersSplitterBackgroundGlyph;
             }
@@ -539,8 +531,7 @@ namespace Elegant.Ui.NavigationBar.Theme.Office2007Silver
                 {
                     // Normal drop-down keeps the caption's 1,1,0,1 border, while hovered and
                     // pressed states use no padding.
-                    Padding padding = new Padding(1, 1, 0, 1);
-                    _MinimizedContentDropDownBackgroundNormalGlyph = new TextureGlyph(Resources.NavigationBarMinimizedContentDropDownBackgroundNormal, padding);
+                    _MinimizedContentDropDownBackgroundNormalGlyph = new TextureGlyph(Resources.NavigationBarMinimizedContentDropDownBackgroundNormal, new Padding(1, 1, 0, 1));
                 }
                 return _MinimizedContentDropDownBackgroundNormalGlyph;
             }
