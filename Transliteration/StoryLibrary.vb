@@ -322,8 +322,8 @@ Public Class StoryLibrary
                     Dim parts(5) As String
                     parts(0) = result
                     parts(1) = CipherKeyLoader.DecodeString(79224)
-                    ' The couplet number goes through clipboard.ToPersianDigits before it is joined in, so
-                    ' the text shown for the number is whatever that call returns.
+                    ' The couplet number goes through clipboard.ToPersianDigits before it is
+                    ' joined in, so the text shown for the number is whatever that call returns.
                     parts(2) = clipboard.ToPersianDigits(number.ToString())
                     parts(3) = CipherKeyLoader.DecodeString(79228)
                     parts(4) = couplet
